@@ -1155,7 +1155,7 @@ Public Class MainForm
             Dim CheckCount As Long
             Dim NowYear As String = Year(Now)
             Dim NowMonth As String = Month(Now)
-            Dim NowDay As String = Day(Now)
+            Dim NowDay As String = Now.Day
             Dim TextCombine As String
             Dim BasePath As String = System.AppDomain.CurrentDomain.BaseDirectory & "Load_Data"
 
