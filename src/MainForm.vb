@@ -830,6 +830,7 @@ Public Class MainForm
                 rdbInv.Checked = True
                 rdbPack.Text = "제품번호 검색"
                 rdbPack.Checked = False
+                pnPack.Enabled = True
                 btnDelProd.Enabled = True
                 btnDelProd.Visible = True
                 btnDelProd.Text = "삭  제"
@@ -868,9 +869,8 @@ Public Class MainForm
                 For i = 0 To sqlDataQuery.Length - 1
                     ColCounter = i Mod column_count
                     DgvList(ColCounter) = sqlDataQuery(i)
-                    ' A row is added each time position 15 of a group is stored, so this only
-                    ' lines up when column_count is 16.
-                    If ColCounter = 15 And ConstCheck = True Then
+                    ' A row is added each time the last column of a group is stored.
+                    If ColCounter = column_count - 1 And ConstCheck = True Then
                         dgvDataSearch.Rows.Add(DgvList)
                     Else
                         ConstCheck = True
@@ -1096,9 +1096,9 @@ Public Class MainForm
             ' gives 3.
             Model = cboModel.SelectedIndex + 1
             Type = cboType.SelectedIndex
-            ' The color is looked up by its position in cboColor, not by the State3_Color slot it
-            ' was added from.
-            Color = Color_Num(cboColor.SelectedIndex)
+            ' The color is looked up by the State3_Color slot it was added from, not by its
+            ' position in cboColor.
+            Color = Color_Num(Array.IndexOf(Color_Select, cboColor.SelectedItem))
             _txt = "SELECT ItemCode FROM " & PData_table & " WHERE ModelNum = '" & Model & "' AND TypeNum = '" & Type & "' AND ColorNum = '" & Color & "'"
         ElseIf cboColor.SelectedIndex = -1 And cboType.SelectedIndex <> -1 And cboModel.SelectedIndex <> -1 Then
             Model = cboModel.SelectedIndex + 1
@@ -1240,7 +1240,7 @@ Public Class MainForm
 
         dgv_Setting(False)
 
-        If today_prod(DeliveryData, 16) Then
+        If today_prod(DeliveryData, 15) Then
             MsgBox("데이터를 불러오는 도중 오류가 발생하였습니다. 데이터를 확인하여 주십시오.", MsgBoxStyle.Critical)
         End If
         ' The grid keeps its new-row placeholder, so a Count of 1 means no data rows were loaded.
