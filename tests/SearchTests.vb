@@ -3,7 +3,7 @@ Public Class SearchTests
 
     <Fact>
     Public Sub StateDataListsTodayOrdersWithOrWithoutPacking()
-        ClearTables()
+        Reset()
         Assert.StartsWith("금일 출하 데이터가 존재하지 않습니다.", Assert.Single(Click(Main.btnStateData, Ok)))
         AddOrder("E1", "I1", Today, "P1")
         AddOrder("E2", "I2", Today, "")
@@ -25,7 +25,7 @@ Public Class SearchTests
 
     <Fact>
     Public Sub DateSearchOfAllListsShipmentsInTheRange()
-        ClearTables()
+        Reset()
         AddShipped("I1")
         AddOrder("E-late", "I2", "2026-03-06", "P-I2")
         AddPacking("P-I2", Now, "S2")
@@ -37,7 +37,7 @@ Public Class SearchTests
 
     <Fact>
     Public Sub CategorySearchMatchesModelTypeAndColorCodes()
-        ClearTables()
+        Reset()
         ' MAXIMUM is ModelNum 3 and V2 is TypeNum 1. Purple stores 8, Black 1, Black_Gold 9, Pink 3.
         For Each item In {({"MX-P", 8}), ({"MX-K", 1}), ({"MX-G", 9}), ({"MX-N", 3})}
             AddItem("telranorProdList", item(0), 3, 1, item(1))
@@ -63,7 +63,7 @@ Public Class SearchTests
 
     <Fact>
     Public Sub ComponentSearchMatchesItemCodesOfTheComponent()
-        ClearTables()
+        Reset()
         AddItem("telranorComponentTbl", "GEL-1", 3)
         AddItem("telranorComponentTbl", "GEL-2", 3)
         AddItem("telranorComponentTbl", "CREAM", 6)
@@ -77,7 +77,7 @@ Public Class SearchTests
 
     <Fact>
     Public Sub CategorySearchTellsWhatIsMissing()
-        ClearTables()
+        Reset()
         Main.cboModel.SelectedIndex = -1
         Assert.StartsWith("검색 결과가 없습니다.", Assert.Single(Click(Main.btnSearch2, Ok)))
         Main.cboModel.SelectedItem = "구성품"
@@ -88,7 +88,7 @@ Public Class SearchTests
 
     <Fact>
     Public Sub PackingDaySearchListsPackingRecordsInTheRange()
-        ClearTables()
+        Reset()
         AddPacking("P1", #2026-03-01 10:00#, "S1")
         AddPacking("P2", #2026-03-05 23:00#, "S2")
         AddPacking("P3", #2026-03-06 00:00#, "S3")
@@ -106,7 +106,7 @@ Public Class SearchTests
 
     <Fact>
     Public Sub CustomerSearchByNamePhoneOrBoth()
-        ClearTables()
+        Reset()
         AddOrder("E1", "I1", Today, "P1", "홍길동", "010-1")
         AddOrder("E2", "I2", Today, "P2", "홍길동", "010-2")
         AddOrder("E3", "I3", Today, "P3", "김철수", "010-1")
@@ -131,12 +131,13 @@ Public Class SearchTests
 
     <Fact>
     Public Sub OrderCodeSearchTypedWholeOrBuiltFromDateAndNumber()
-        ClearTables()
+        Reset()
         AddOrder("E040221/20260301/1", "I1", Today, "P1")
         AddOrder("E040221/20260301/2", "I2", Today, "P2")
         AddPacking("P1", Now, "S1")
         AddPacking("P2", Now, "S2")
         Main.cboSearch.SelectedIndex = 1
+        Main.txbStNum.Text = ""
         Assert.StartsWith("정보를 입력하지 않았습니다.", Assert.Single(Click(Main.btnOneSearch, Ok)))
         Main.txbStNum.Text = "E040221/20260301/1"
         Click(Main.btnOneSearch)
@@ -150,7 +151,7 @@ Public Class SearchTests
 
     <Fact>
     Public Sub PackingAndInvoiceSearch()
-        ClearTables()
+        Reset()
         AddOrder("E1", "I1", Today, "P1", invoice:="INV-A")
         AddOrder("E2", "I2", Today, "P2", invoice:="INV-B")
         AddPacking("P1", Now, "S1")
@@ -168,7 +169,7 @@ Public Class SearchTests
 
     <Fact>
     Public Sub PackingDataSearchByCodeOrSerial()
-        ClearTables()
+        Reset()
         AddPacking("P1", Now, "AB-100")
         AddPacking("P2", Now, "AB-200")
         AddPacking("P3", Now, "CD-100")

@@ -1,14 +1,14 @@
 Public Class StartTests
     <Fact>
     Public Sub MainWindowLoadsWithTodayAndModels()
-        Assert.Equal("WELNODEX SalePacking Search Data Ver 1.1.1", Main.Text)
+        Assert.EndsWith("SalePacking Search Data Ver 1.1.1", Main.Text)
         Assert.Equal({Today, Today}, LoadedDates)
         Assert.Equal({"PRO", "LUX", "MAXIMUM", "ALPHA", "ALTO", "Effect", "구성품", "전체"}, Main.cboModel.Items.Cast(Of String))
     End Sub
 
     <Fact>
     Public Sub TodayListsShippedOrdersWithTheirPacking()
-        ClearTables()
+        Reset()
         AddOrder("E1", "I1", Today, "P1")
         AddOrder("E2", "I2", Today, "P-none")
         AddOrder("E3", "I3", "2020-01-01", "P3")

@@ -38,7 +38,10 @@ Module Ui
                     handled.Add(f)
                     Dim text = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                     If text IsNot Nothing Then shown.Add(text.GetValue(f))
-                    If handled.Count <= answers.Length Then answers(handled.Count - 1)(f) Else f.DialogResult = DialogResult.Cancel
+                    ' Posted, so that a box the answer opens is seen by a later tick: Mono's timer
+                    ' does not tick again while a tick is still running.
+                    Dim reply = If(handled.Count <= answers.Length, answers(handled.Count - 1), Press(DialogResult.Cancel))
+                    f.BeginInvoke(Sub() reply(f))
                 Next
             End Sub
         timer.Start()
@@ -73,7 +76,12 @@ Module Ui
         End Using
     End Function
 
-    Public Sub ClearTables()
+    ''' <summary>
+    ''' Empties the tables and puts both mode combos back to no choice.
+    ''' </summary>
+    Public Sub Reset()
+        Main.cboSearch.SelectedIndex = -1
+        Main.cboModel.SelectedIndex = -1
         For Each table In {"telranorOrderDB.telranorOrderTbl", "telranorTesterDB.telranorSalesPackingTbl", "telranorTesterDB.telranorProdList", "telranorTesterDB.telranorComponentTbl"}
             Sql("DELETE FROM " & table)
         Next
