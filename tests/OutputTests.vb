@@ -42,12 +42,13 @@ Public Class OutputTests
     End Sub
 
     ''' <summary>
-    ''' Exports the grid and returns the file as header and rows, each split into its fields.
+    ''' Exports the grid and returns the file as header and rows, each split into its fields at the
+    ''' commas outside quotes.
     ''' </summary>
     Private Function Export(name As String) As String()()
         Assert.Equal({"엑셀 파일 저장이 완료되었습니다."}, Click(Main.btnExcel, Ok))
         Dim path = System.IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory & "Load_Data", Folder, name)
-        Return File.ReadAllLines(path, System.Text.Encoding.UTF8).Where(Function(l) l <> "").Select(Function(l) l.Split(","c)).ToArray()
+        Return File.ReadAllLines(path, System.Text.Encoding.UTF8).Where(Function(l) l <> "").Select(Function(l) Text.RegularExpressions.Regex.Split(l, ",(?=(?:[^""]*""[^""]*"")*[^""]*$)")).ToArray()
     End Function
 
     Private ReadOnly Folder As String = Now.Year & "_" & Now.Month & "_" & Now.Day
@@ -68,12 +69,16 @@ Public Class OutputTests
         Assert.Equal({"전표번호", "회사명", "주문자명", "전화번호", "참조", "등록일자", "품목코드", "품목명", "수량", "페이스샷", "눈가샷", "송장번호", "패킹번호", "제품 시리얼 번호", "무게"}, csv(0))
         Assert.Equal({"E1", "회사", "홍길동", "010-1234-5678", "'""참조""", """" & Today & """", "I1", "품목", """1""", "0", "0", "INV1", "P1", "SN-P1", """1.5"""}, csv(1))
 
+        Sql("UPDATE telranorOrderDB.telranorOrderTbl SET Address = '서울시 강남구, 101호', Item_Name = 'PRO 세트, 화이트'")
         Click(Main.btnStateData)
         csv = Export(Folder & "_1.CSV")
         Assert.Equal(15, csv(0).Length)
         Assert.Equal(15, csv(1).Length)
         Assert.Equal("전표번호", csv(0)(0))
         Assert.Equal("E1", csv(1)(0))
+        Assert.Equal("'010-1234-5678", csv(1)(Array.IndexOf(csv(0), "전화번호")))
+        Assert.Equal("""서울시 강남구, 101호""", csv(1)(Array.IndexOf(csv(0), "주소")))
+        Assert.Equal("""PRO 세트, 화이트""", csv(1)(Array.IndexOf(csv(0), "품목명")))
         Assert.Equal("I1", csv(1)(Array.IndexOf(csv(0), "품목코드")))
         Assert.Equal("SN-P1", csv(1)(Array.IndexOf(csv(0), "제품 시리얼번호")))
 
