@@ -42,13 +42,13 @@ Public Class OutputTests
     End Sub
 
     ''' <summary>
-    ''' Exports the grid and returns the file as header and rows, each split into its fields at the
-    ''' commas outside quotes.
+    ''' Exports the grid and returns the file as header and rows, each split into its fields as a CSV
+    ''' reader does: a quote opens a quoted field only at the start of a field.
     ''' </summary>
     Private Function Export(name As String) As String()()
         Assert.Equal({"엑셀 파일 저장이 완료되었습니다."}, Click(Main.btnExcel, Ok))
         Dim path = System.IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory & "Load_Data", Folder, name)
-        Return File.ReadAllLines(path, System.Text.Encoding.UTF8).Where(Function(l) l <> "").Select(Function(l) Text.RegularExpressions.Regex.Split(l, ",(?=(?:[^""]*""[^""]*"")*[^""]*$)")).ToArray()
+        Return File.ReadAllLines(path, System.Text.Encoding.UTF8).Where(Function(l) l <> "").Select(Function(l) Text.RegularExpressions.Regex.Matches(l, "(?:^|,)(""(?:[^""]|"""")*""(?=,|$)|[^,]*)").Cast(Of Text.RegularExpressions.Match)().Select(Function(m) m.Groups(1).Value).ToArray()).ToArray()
     End Function
 
     Private ReadOnly Folder As String = Now.Year & "_" & Now.Month & "_" & Now.Day
@@ -64,10 +64,11 @@ Public Class OutputTests
         AddOrder("E1", "I1", Today, "P1")
         AddPacking("P1", Now, "S1")
         Sql("UPDATE telranorTesterDB.telranorSalesPackingTbl SET Elicolltonercnt = 7, Gummycnt = 5, Stickjellycnt = 6")
+        Sql("UPDATE telranorOrderDB.telranorOrderTbl SET Refer = '문 앞, 부재시'")
         Click(Main.btnToday)
         Dim csv = Export(Folder & ".CSV")
         Assert.Equal({"전표번호", "회사명", "주문자명", "전화번호", "참조", "등록일자", "품목코드", "품목명", "수량", "페이스샷", "눈가샷", "송장번호", "패킹번호", "제품 시리얼 번호", "무게"}, csv(0))
-        Assert.Equal({"E1", "회사", "홍길동", "010-1234-5678", "'""참조""", """" & Today & """", "I1", "품목", """1""", "0", "0", "INV1", "P1", "SN-P1", """1.5"""}, csv(1))
+        Assert.Equal({"E1", "회사", "홍길동", "'010-1234-5678", """문 앞, 부재시""", """" & Today & """", "I1", "품목", """1""", "0", "0", "INV1", "P1", "SN-P1", """1.5"""}, csv(1))
 
         Sql("UPDATE telranorOrderDB.telranorOrderTbl SET Address = '서울시 강남구, 101호', Item_Name = 'PRO 세트, 화이트'")
         Click(Main.btnStateData)
