@@ -2,16 +2,22 @@ Public Class Today_Change
     Private Sub btnTodayOK_Click(sender As Object, e As EventArgs) Handles btnTodayOK.Click
         Dim start_date As Date
         Dim fin_date As Date
-        start_date = nud_st_year.Text + "-" + nud_st_month.Text + "-" + nud_st_day.Text
-        fin_date = nud_en_year.Text + "-" + nud_en_month.Text + "-" + nud_en_day.Text
+        Try
+            start_date = nud_st_year.Text + "-" + nud_st_month.Text + "-" + nud_st_day.Text
+            fin_date = nud_en_year.Text + "-" + nud_en_month.Text + "-" + nud_en_day.Text
+        Catch ex As InvalidCastException
+            ' A day past the end of its month, such as 4-31, is no date.
+            MsgBox("존재하지 않는 날짜입니다." + vbCrLf + "날짜를 다시 지정하여 주십시오.", MsgBoxStyle.Critical)
+            Exit Sub
+        End Try
         ' Equal start and end dates pass. Only a start later than the end is rejected.
         If Not (DateDiff(DateInterval.Day, start_date, fin_date) >= 0) Then
             MsgBox("시작 날짜가 끝 날짜보다 큽니다." + vbCrLf + "날짜를 다시 지정하여 주십시오.", MsgBoxStyle.Critical)
         Else
-            ' Load splits these labels at "-", so the text written here must keep the
-            ' year-month-day shape.
-            MainForm.lbStDate.Text = start_date
-            MainForm.lbEnDate.Text = fin_date
+            ' Load splits these labels at "-", so the text is written in the year-month-day
+            ' shape whatever the culture's short date.
+            MainForm.lbStDate.Text = Format(start_date, "yyyy-MM-dd")
+            MainForm.lbEnDate.Text = Format(fin_date, "yyyy-MM-dd")
             Me.Close()
         End If
     End Sub

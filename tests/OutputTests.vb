@@ -19,6 +19,9 @@ Public Class OutputTests
         Main.lbStDate.Text = "2026-03-05"
         Main.lbEnDate.Text = "2026-11-19"
         Dim loaded As String = Nothing
+        ' A culture whose short date is not year-month-day must not reach the labels.
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
         Click(Main.btnDateCh, Sub(f)
                                   Dim dialog = DirectCast(f, Today_Change)
                                   loaded = String.Join(" ", dialog.nud_st_year.Value, dialog.nud_st_month.Value, dialog.nud_st_day.Value, dialog.nud_en_year.Value, dialog.nud_en_month.Value, dialog.nud_en_day.Value)
@@ -32,6 +35,17 @@ Public Class OutputTests
                                               DirectCast(f, Today_Change).btnTodayCC.PerformClick()
                                           End Sub, Ok)
         Assert.StartsWith("시작 날짜가 끝 날짜보다 큽니다.", Assert.Single(shown))
+        shown = Click(Main.btnDateCh, Sub(f)
+                                          Dim dialog = DirectCast(f, Today_Change)
+                                          dialog.nud_st_month.Text = 4 : dialog.nud_st_day.Text = 31
+                                          Try
+                                              dialog.btnTodayOK.PerformClick()
+                                          Finally
+                                              dialog.btnTodayCC.PerformClick()
+                                          End Try
+                                      End Sub, Ok)
+        Threading.Thread.CurrentThread.CurrentCulture = culture
+        Assert.StartsWith("존재하지 않는 날짜입니다.", Assert.Single(shown))
         Click(Main.btnDateCh, SetRange(#2026-01-01#, #2026-12-31#, Function(d) d.btnTodayCC))
         Assert.Equal({"2026-04-07", "2026-04-07"}, {Main.lbStDate.Text, Main.lbEnDate.Text})
 
