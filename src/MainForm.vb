@@ -44,8 +44,7 @@ Public Class MainForm
     Dim Color_Num(7) As Short
 
     ''' <summary>
-    ''' These are Color_Select slots offered for MAXIMUM types other than SET_V1: 0, 5 and 6, which
-    ''' are White, Purple and Black_Gold.
+    ''' These are the Color_Select slots offered for MAXIMUM types other than SET_V1.
     ''' </summary>
     Dim ColorV2_Num(2) As Short
     Dim ColorAL_Num(0) As Short
@@ -398,10 +397,10 @@ Public Class MainForm
         Color_Num(State3_Color.Mint) = 7
         Color_Num(State3_Color.Purple) = 8
         Color_Num(State3_Color.Black_Gold) = 9
-        ColorV2_Num(0) = 0
-        ColorV2_Num(1) = 5
-        ColorV2_Num(2) = 6
-        ColorAL_Num(0) = 0
+        ColorV2_Num(0) = State3_Color.White
+        ColorV2_Num(1) = State3_Color.Purple
+        ColorV2_Num(2) = State3_Color.Black_Gold
+        ColorAL_Num(0) = State3_Color.White
 
         steProd_Select(State2_Prod.Mask5) = "아쿠아 마스크"
         steProd_Select(State2_Prod.Mask10) = "리프팅 마스크"
