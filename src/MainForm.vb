@@ -1533,7 +1533,7 @@ Public Class MainForm
     Private Function PackingSerialSearch(packingNum As String) As String
         Dim PackData As String = String.Empty
 
-        DBCMD = "SELECT Main_Product_SN,Main_FACE_SN,Main_EYE_SN,Pro_Face_Serial,Pro_Eye_Serial,Pro_Body_Serial,Lux_Face_Serial,Lux_Eye_Serial,Lux_Body_Serial,MAXIMUM_SN,Alpha_Set_Serial,Alpha_Face_Serial,Alpha_Eye_Serial,Alpha_Body_Serial,Alto_Serial,Effect_Serial FROM " & sales_db & " WHERE PackingCode = '" & MySqlHelper.EscapeString(Convert.ToString(packingNum)) & "'"
+        DBCMD = "SELECT Main_Product_SN,Main_FACE_SN,Main_EYE_SN,Pro_Face_Serial,Pro_Eye_Serial,Pro_Body_Serial,Lux_Face_Serial,Lux_Eye_Serial,Lux_Body_Serial,MAXIMUM_SN,Alpha_Set_Serial,Alpha_Face_Serial,Alpha_Eye_Serial,Alpha_Body_Serial,Alto_Serial,Effect_Serial FROM " & sales_db & " WHERE PackingCode = '" & MySqlHelper.EscapeString(packingNum) & "'"
 
         If DBQueryReader(DBCMD) Then
             For i = 0 To sqlDataQuery.Length - 1
@@ -1575,7 +1575,7 @@ Public Class MainForm
                         "Serial_Number = NULL, " &
                         "Buy_Type = NULL, " &
                         "release_state = NULL, " &
-                        "note = '" & MySqlHelper.EscapeString(Convert.ToString(NoteData)) & "' WHERE Order_Code = '" & MySqlHelper.EscapeString(Convert.ToString(dgvDataSearch.Rows(i).Cells(0).Value)) & "' AND Item_Code = '" & MySqlHelper.EscapeString(Convert.ToString(dgvDataSearch.Rows(i).Cells(7).Value)) & "'"
+                        "note = '" & MySqlHelper.EscapeString(NoteData) & "' WHERE Order_Code = '" & MySqlHelper.EscapeString(Convert.ToString(dgvDataSearch.Rows(i).Cells(0).Value)) & "' AND Item_Code = '" & MySqlHelper.EscapeString(Convert.ToString(dgvDataSearch.Rows(i).Cells(7).Value)) & "'"
 
                     If Not DBCommand(DBCMD) Then
                         Return False
