@@ -1,6 +1,3 @@
-Imports System.IO
-Imports SalePacking_Search_Data
-
 Public Class OutputTests
     Private ReadOnly Ok As Action(Of Form) = Press(DialogResult.OK)
 
