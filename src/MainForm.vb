@@ -21,20 +21,19 @@ Public Class MainForm
     Dim sales_db As String = sales_table '- Sales_DB 기본 전역 변수
 
     ''' <summary>
-    ''' The upper bound 105 equals DgvColNameList.Weight, which gives one slot per grid column. A
-    ''' column added to the enum needs this bound raised too.
+    ''' One slot per grid column, in DgvColNameList order.
     ''' </summary>
-    Dim DgvColName(105) As String
+    Dim DgvColName(DgvColNameList.MAXCol - 1) As String
     Dim State1_select(8) As String
     Dim SteDual_Select(3) As String
     Dim SteMAX_Select(1) As String
     Dim SteALTO_Select(0) As String
     Dim SteEffect_Select(0) As String
     ''' <summary>
-    ''' Slots follow State2_Prod positions 0 to 72. The combo index of an entry is sent as ProdCode,
-    ''' so an entry must stay at its slot.
+    ''' Slots follow State2_Prod positions. The combo index of an entry is sent as ProdCode, so an
+    ''' entry must stay at its slot.
     ''' </summary>
-    Dim steProd_Select(72) As String
+    Dim steProd_Select(State2_Prod.MAXEnum - 1) As String
 
     Dim Color_Select(7) As String
     ''' <summary>
